@@ -9,7 +9,7 @@ Partial Public Class Form1
     '10-02-2015
     Public valore_monitorizzato As Integer
     Public numero_porte_com As Integer
-    Public array_porte_com As String()
+    Public array_porte_com(9) As String
 
     ''' <summary>
     ''' Clamps every tuning value to its allowed range, enforces ordering between the spin steps and

@@ -1,0 +1,2 @@
+Public Class Form4
+End Class

@@ -1,0 +1,2 @@
+Public Class Form6
+End Class
