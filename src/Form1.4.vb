@@ -258,8 +258,10 @@ Partial Public Class Form1
             porta_temp = port
 
         Next
-        ' numero_porte_com is the number of names listed, and 0 when no serial ports exist.
+        ' numero_porte_com is the number of names listed, and 0 when no serial ports exist; the
+        ' last name listed becomes porta_com.
         numero_porte_com = contatore
+        porta_com = porta_temp
 
     End Sub
 
@@ -440,8 +442,9 @@ Partial Public Class Form1
 
     Private Sub Button39_Click(sender As System.Object, e As System.EventArgs) Handles Button39.Click
         registro("Save as...")
-        SaveFileDialog1.ShowDialog()
-        ' An empty or very short FileName, such as after a cancelled dialog, skips writing.
+        ' A cancelled dialog keeps the name it was opened with, so it is cleared: an empty or very
+        ' short FileName skips writing.
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then SaveFileDialog1.FileName = ""
         If Len(SaveFileDialog1.FileName) > 2 Then
             FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
             ' Write emits comma-delimited fields that Input reads back. v_speed_connection and the

@@ -19,5 +19,10 @@ socat pty,raw,echo=0,link=/dev/ttyUSB9 EXEC:"mono $PWD/bin/EcuStandIn.exe ${1:-5
     </dev/null >/dev/null 2>&1 &
 echo $! > $pidfile
 for i in $(seq 100); do [ -e /dev/ttyUSB9 ] && break; sleep 0.1; done
+# Returns once the stand-in answers the probe.
+exec 3<>/dev/ttyUSB9
+printf T >&3
+read -r -n 1 -t 10 _ <&3
+exec 3>&-
 mkdir -p /dev/serial/by-id
 ln -s /dev/ttyUSB9 "$link"
