@@ -30,6 +30,7 @@ Partial Class Form3
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.ReadOnly = True
         Me.TextBox1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox1.TabStop = False
         Me.TextBox1.Text = "MANUAL" & vbCrLf & vbCrLf & _
             "1. Connect the USB cable to the ECU and switch the ECU on." & vbCrLf & _
             "2. COM settings: with 'Manual config COM' unchecked the program finds the ECU by itself at every job. Checked, press UPDATE and choose the port in the list: that port is then used." & vbCrLf & _
