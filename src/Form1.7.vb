@@ -436,18 +436,20 @@ STOP_RICEZIONE:
             porta_com = ListBox1.Items(numero_porte_com - 1)
             My.Settings.porta_com = porta_com
             My.Settings.Save()
-            Try
-                SerialPort1.PortName = porta_com
-                ' ReceivedBytesThreshold only affects the DataReceived event. The reads in this
-                ' form call ReadChar directly.
-                SerialPort1.ReceivedBytesThreshold = 2
-                SerialPort1.BaudRate = 57600
-                If SerialPort1.IsOpen = False Then
-                    SerialPort1.Open()
-                End If
-            Catch ex As Exception
-                MsgBox(ex.Message)
-            End Try
+            Using SerialPort1
+                Try
+                    SerialPort1.PortName = porta_com
+                    ' ReceivedBytesThreshold only affects the DataReceived event. The reads in this
+                    ' form call ReadChar directly.
+                    SerialPort1.ReceivedBytesThreshold = 2
+                    SerialPort1.BaudRate = 57600
+                    If SerialPort1.IsOpen = False Then
+                        SerialPort1.Open()
+                    End If
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                End Try
+            End Using
         End If
     End Sub
 

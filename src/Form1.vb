@@ -130,6 +130,10 @@ Partial Public Class Form1
 
         Label18.Text = Str(v_gas_level)
         Label22.Text = Str(v_gas_level_b)
+        If (CheckBox2.Checked = True) Then
+            Label22.Text = Str(100 - v_gas_level_b)
+            Label18.Text = Str(100 - v_gas_level)
+        End If
 
         Label16.Text = Str(v_gas_shift)
         Label20.Text = Str(v_gas_shift_b)

@@ -70,8 +70,11 @@ Public Class EcuTests
         Assert.False(f.ListBox1.Enabled)
         f.CheckBox1.Checked = True
         Assert.True(f.ListBox1.Enabled AndAlso f.Button37.Enabled AndAlso TALLENIA.My.MySettings.Default.info_check_com)
+        ' UPDATE only checks that the port opens: pressed again, it finds it closed.
+        f.Button37.PerformClick()
         f.Button37.PerformClick()
         Assert.Equal(f.ListBox1.Items(f.ListBox1.Items.Count - 1), f.porta_com)
+        Assert.Empty(Messaggi)
         f.ListBox1.SelectedItem = "/dev/ttyUSB9"
         Assert.Equal("/dev/ttyUSB9", TALLENIA.My.MySettings.Default.porta_com)
         Assert.EndsWith("Updating comunication port: /dev/ttyUSB9", f.TextBox1.Lines(0))
@@ -79,6 +82,7 @@ Public Class EcuTests
         Assert.EndsWith("RECEIVE COMPLETED", f.TextBox1.Lines(0))
         ' A probe would have saved the adapter's by-id link.
         Assert.Equal("/dev/ttyUSB9", TALLENIA.My.MySettings.Default.porta_com)
+        Assert.Empty(Messaggi)
     End Sub
 
 End Class

@@ -42,6 +42,7 @@ Public Class Form1Tests
         Dim porte As String() = IO.Ports.SerialPort.GetPortNames()
         Assert.Equal("1> connection found: " & porte(porte.Length - 1), f.TextBox1.Lines(0))
         Assert.True(f.ListBox1.Enabled)
+        Assert.Empty(Messaggi)
     End Sub
 
     <Fact>
@@ -92,12 +93,23 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub BankingAngleSensorShowsLeanWordingAndComplementedLevels()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".gpo")
         Dim f As Form1 = Avvia()
         f.CheckBox2.Checked = True
         Assert.Equal({"Initialize zero banking", " 40", " 90"}, {f.Button33.Text, f.Label18.Text, f.Label22.Text})
         f.Button18.PerformClick()
         Assert.Equal(" 39", f.Label18.Text)
         Assert.Equal(1, TALLENIA.My.MySettings.Default.banking_angle_sensor)
+        ' The refresh after READ ECU, PROGRAM ECU and the wizards, and the one after OPEN.
+        f.SaveFileDialog1.FileName = file
+        f.Button39.PerformClick()
+        f.v_gas_level = 80
+        f.v_gas_level_b = 22
+        f.aggiorno_etichette()
+        Assert.Equal({" 20", " 78"}, {f.Label18.Text, f.Label22.Text})
+        f.OpenFileDialog1.FileName = file
+        f.Button38.PerformClick()
+        Assert.Equal({" 39", " 90"}, {f.Label18.Text, f.Label22.Text})
     End Sub
 
     <Fact>
