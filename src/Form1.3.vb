@@ -249,7 +249,7 @@ Partial Public Class Form1
             Form4.Label2.Text = Form4.Label2.Text & "Minimum = low effect (of traction control) when the tyre slide" & vbCrLf
             Form4.Label2.Text = Form4.Label2.Text & "Normal = normal effect (of traction control) when the tyre slide" & vbCrLf
             Form4.Label2.Text = Form4.Label2.Text & "High = big effect when (of traction control) the tyre slide" & vbCrLf
-            Form4.Label3.Text = "Selezionare il livello dell'anti impennamento:" & vbCrLf
+            Form4.Label3.Text = "Select the level of anti wheely:" & vbCrLf
             Form4.Label3.Text = Form4.Label3.Text & "Minimum = low effect (of traction control) during the wheely" & vbCrLf
             Form4.Label3.Text = Form4.Label3.Text & "Normal = normal effect (of traction control) during the wheely" & vbCrLf
             Form4.Label3.Text = Form4.Label3.Text & "Maximum = big effect (of traction control) during the wheely" & vbCrLf

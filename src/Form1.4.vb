@@ -377,31 +377,34 @@ Partial Public Class Form1
 
         If My.Computer.FileSystem.FileExists(OpenFileDialog1.FileName) Then
             FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input)
-            ' Fields are read in the same order Button39_Click writes them. Changing one order
-            ' without the other shifts every later value. A shorter file leaves the remaining
-            ' fields at their current values.
-            If Not EOF(1) Then Input(1, v_spin_1)
-            If Not EOF(1) Then Input(1, v_spin_2)
-            If Not EOF(1) Then Input(1, v_spin_3)
-            If Not EOF(1) Then Input(1, v_cut_1)
-            If Not EOF(1) Then Input(1, v_cut_2)
-            If Not EOF(1) Then Input(1, v_cut_3)
-            If Not EOF(1) Then Input(1, v_gas_level)
-            If Not EOF(1) Then Input(1, v_gas_level_b)
-            If Not EOF(1) Then Input(1, v_gas_shift)
-            If Not EOF(1) Then Input(1, v_gas_shift_b)
-            If Not EOF(1) Then Input(1, v_gas_power)
-            If Not EOF(1) Then Input(1, v_fr_pulse)
-            If Not EOF(1) Then Input(1, v_rr_pulse)
-            If Not EOF(1) Then Input(1, v_fr_dim)
-            If Not EOF(1) Then Input(1, v_rr_dim)
-            If Not EOF(1) Then Input(1, v_map_shift)
-            If Not EOF(1) Then Input(1, v_engine)
-            If Not EOF(1) Then Input(1, v_gear_timing)
-            If Not EOF(1) Then Input(1, v_gear_force)
-            ' Values are shown as read. check_value_parameter is not called in this handler, so no
-            ' range or ordering rules are applied to loaded values.
-            FileClose(1)
+            Try
+                ' Fields are read in the same order Button39_Click writes them. Changing one order
+                ' without the other shifts every later value. A shorter file leaves the remaining
+                ' fields at their current values.
+                If Not EOF(1) Then Input(1, v_spin_1)
+                If Not EOF(1) Then Input(1, v_spin_2)
+                If Not EOF(1) Then Input(1, v_spin_3)
+                If Not EOF(1) Then Input(1, v_cut_1)
+                If Not EOF(1) Then Input(1, v_cut_2)
+                If Not EOF(1) Then Input(1, v_cut_3)
+                If Not EOF(1) Then Input(1, v_gas_level)
+                If Not EOF(1) Then Input(1, v_gas_level_b)
+                If Not EOF(1) Then Input(1, v_gas_shift)
+                If Not EOF(1) Then Input(1, v_gas_shift_b)
+                If Not EOF(1) Then Input(1, v_gas_power)
+                If Not EOF(1) Then Input(1, v_fr_pulse)
+                If Not EOF(1) Then Input(1, v_rr_pulse)
+                If Not EOF(1) Then Input(1, v_fr_dim)
+                If Not EOF(1) Then Input(1, v_rr_dim)
+                If Not EOF(1) Then Input(1, v_map_shift)
+                If Not EOF(1) Then Input(1, v_engine)
+                If Not EOF(1) Then Input(1, v_gear_timing)
+                If Not EOF(1) Then Input(1, v_gear_force)
+                ' Values are shown as read. check_value_parameter is not called in this handler, so no
+                ' range or ordering rules are applied to loaded values.
+            Finally
+                FileClose(1)
+            End Try
             registro("File opened: " + OpenFileDialog1.FileName)
         Else
             MsgBox("File not found", MsgBoxStyle.OkOnly)
@@ -527,6 +530,7 @@ Partial Public Class Form1
 
             risposta_ricevuta = ""
             SerialPort1_DataReceive(risposta_ricevuta)
+            If errori_com <> 0 Then Exit Sub
             valore_acquisito = 0
 
             ' The reply is read one character at a time as decimal digits until "E". Each digit is

@@ -79,6 +79,7 @@ Partial Public Class Form1
         End If
 
         SerialPort1_DataReceive(ricevi_byte)
+        If errori_com <> 0 Then GoTo fine02
         valore_ricevuto = 0
 
 
@@ -96,6 +97,7 @@ Partial Public Class Form1
 
 
         SerialPort1_DataReceive(ricevi_byte)
+        If errori_com <> 0 Then GoTo fine02
         valore_ricevuto = 0
 
 
@@ -111,6 +113,7 @@ Partial Public Class Form1
 
 
         SerialPort1_DataReceive(ricevi_byte)
+        If errori_com <> 0 Then GoTo fine02
         valore_ricevuto = 0
 
 
@@ -125,6 +128,7 @@ Partial Public Class Form1
         barra_avanzamento(0, 9, 3)
 
         SerialPort1_DataReceive(ricevi_byte)
+        If errori_com <> 0 Then GoTo fine02
         valore_ricevuto = 0
 
 
@@ -142,6 +146,7 @@ Partial Public Class Form1
         barra_avanzamento(0, 9, 4)
 
         SerialPort1_DataReceive(ricevi_byte)
+        If errori_com <> 0 Then GoTo fine02
         valore_ricevuto = 0
 
 
@@ -156,6 +161,7 @@ Partial Public Class Form1
         barra_avanzamento(0, 9, 5)
 
         SerialPort1_DataReceive(ricevi_byte)
+        If errori_com <> 0 Then GoTo fine02
         valore_ricevuto = 0
 
 
@@ -171,6 +177,7 @@ Partial Public Class Form1
         barra_avanzamento(0, 9, 6)
 
         SerialPort1_DataReceive(ricevi_byte)
+        If errori_com <> 0 Then GoTo fine02
         valore_ricevuto = 0
 
 
@@ -185,6 +192,7 @@ Partial Public Class Form1
         barra_avanzamento(0, 9, 7)
 
         SerialPort1_DataReceive(ricevi_byte)
+        If errori_com <> 0 Then GoTo fine02
         valore_ricevuto = 0
 
 
@@ -200,6 +208,7 @@ Partial Public Class Form1
         barra_avanzamento(0, 9, 8)
 
         SerialPort1_DataReceive(ricevi_byte)
+        If errori_com <> 0 Then GoTo fine02
         valore_ricevuto = 0
 
 

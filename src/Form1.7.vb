@@ -62,6 +62,7 @@ Partial Public Class Form1
         ' example, "1", "2", "7", "E" gives 1*100 + 2*10 + 7 = 127. A bare "E" gives 0. Other
         ' characters are not checked and are folded in as Asc - 48.
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -76,6 +77,7 @@ Partial Public Class Form1
         ' The third argument counts received values from 0 to 19 against a maximum of 19.
         barra_avanzamento(0, 19, 1)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -87,6 +89,7 @@ Partial Public Class Form1
         v_spin_2 = dato
         barra_avanzamento(0, 19, 2)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -98,6 +101,7 @@ Partial Public Class Form1
         v_spin_3 = dato
         barra_avanzamento(0, 19, 3)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -109,6 +113,7 @@ Partial Public Class Form1
         v_cut_1 = dato
         barra_avanzamento(0, 19, 4)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -120,6 +125,7 @@ Partial Public Class Form1
         v_cut_2 = dato
         barra_avanzamento(0, 19, 5)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -131,6 +137,7 @@ Partial Public Class Form1
         v_cut_3 = dato
         barra_avanzamento(0, 19, 6)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -142,6 +149,7 @@ Partial Public Class Form1
         v_gas_level = dato
         barra_avanzamento(0, 19, 7)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -153,6 +161,7 @@ Partial Public Class Form1
         v_gas_level_b = dato
         barra_avanzamento(0, 19, 8)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -164,6 +173,7 @@ Partial Public Class Form1
         v_gas_shift = dato
         barra_avanzamento(0, 19, 9)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -175,6 +185,7 @@ Partial Public Class Form1
         v_gas_shift_b = dato
         barra_avanzamento(0, 19, 10)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -186,6 +197,7 @@ Partial Public Class Form1
         v_gas_power = dato
         barra_avanzamento(0, 19, 11)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -197,6 +209,7 @@ Partial Public Class Form1
         v_fr_pulse = dato
         barra_avanzamento(0, 19, 12)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -208,6 +221,7 @@ Partial Public Class Form1
         v_rr_pulse = dato
         barra_avanzamento(0, 19, 13)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -219,6 +233,7 @@ Partial Public Class Form1
         v_fr_dim = dato
         barra_avanzamento(0, 19, 14)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -230,6 +245,7 @@ Partial Public Class Form1
         v_rr_dim = dato
         barra_avanzamento(0, 19, 15)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -241,6 +257,7 @@ Partial Public Class Form1
         v_map_shift = dato
         barra_avanzamento(0, 19, 16)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -261,6 +278,7 @@ Partial Public Class Form1
         End If
         barra_avanzamento(0, 19, 17)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48
@@ -272,6 +290,7 @@ Partial Public Class Form1
         v_gear_timing = dato
         barra_avanzamento(0, 19, 18)
         SerialPort1_DataReceive(a) 'aspetto set up
+        If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
         While a <> "E"
             dato = dato * 10 + Asc(a) - 48

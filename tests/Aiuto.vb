@@ -71,6 +71,23 @@ Friend Module Aiuto
         Assert.Equal(0, p.ExitCode)
     End Sub
 
+    ''' <summary>
+    ''' In place of the ECU stand-in, a unit that answers the first requests with these characters,
+    ''' one each, and then falls silent, as when the cable is pulled in the middle of a transfer.
+    ''' </summary>
+    Public Sub Muta(ByVal risposte As String)
+        Process.Start("bash", Radice & "/stubs/ecu.sh stop").WaitForExit()
+        Dim copione As String = IO.Path.Combine(IO.Path.GetTempPath(), "tallenia-muta.sh")
+        IO.File.WriteAllText(copione, "s=$1; while [ -n ""$s"" ]; do read -r -n 1 -d '' _; printf %s ""${s:0:1}""; s=${s:1}; done; exec cat >/dev/null")
+        Attendi(Function() Not IO.File.Exists("/dev/ttyUSB9"))
+        ' Its output is redirected, so that it holds no pipe of the test run open.
+        Dim unita As Process = Process.Start(New ProcessStartInfo("socat", String.Format("pty,raw,echo=0,link=/dev/ttyUSB9 ""EXEC:bash {0} {1}""", copione, risposte)) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        ' So that ecu.sh stops it, as it stops the stand-in.
+        IO.File.WriteAllText("/tmp/tallenia-ecu.pid", CStr(unita.Id))
+        Attendi(Function() IO.File.Exists("/dev/ttyUSB9"))
+        Process.Start("ln", "-s /dev/ttyUSB9 " & Collegamento).WaitForExit()
+    End Sub
+
     ''' <summary>Lets the windows work (Form1's Timer1 among them) until the condition holds, 15 s at most.</summary>
     Public Sub Attendi(ByVal condizione As Func(Of Boolean))
         Dim fine As Date = Date.Now.AddSeconds(15)

@@ -20,6 +20,21 @@ Public Class EcuTests
     End Sub
 
     <Fact>
+    Public Sub ReadEcuStopsWhenTheUnitFallsSilent()
+        ' Silent from the first value on, and after the first value: nothing is shown or saved.
+        For Each risposte As String In {"TR", "TR4E"}
+            Muta(risposte)
+            Dim f As Form1 = Avvia()
+            Dim prima As String() = Valori(f)
+            f.Button35.PerformClick()
+            Assert.DoesNotContain("RECEIVE COMPLETED", f.TextBox1.Text)
+            Assert.Equal(prima, Valori(f))
+            Assert.Equal(0, TALLENIA.My.MySettings.Default.spin_1)
+            Assert.True(f.GroupBox2.Enabled)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ProgramEcuSendsTheValuesOnScreen()
         Centralina()
         Dim f As Form1 = Avvia()

@@ -38,6 +38,16 @@ Public Class Form2Tests
     End Sub
 
     <Fact>
+    Public Sub AdvancedReadStopsWhenTheUnitFallsSilent()
+        For Each risposte As String In {"Tr", "Tr5E"}
+            Muta(risposte)
+            Dim f As Form1 = Avvia()
+            Avanzate(f).Button17.PerformClick()
+            Assert.DoesNotContain("RECEIVE COMPLETED", f.TextBox1.Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub MonitoringShowsEachReadingUntilTurnedOff()
         Centralina(51, 60, 30, 500)
         Dim f As Form1 = Avvia()
@@ -55,6 +65,11 @@ Public Class Form2Tests
         a.Button9.PerformClick()
         Attendi(Function() a.Label5.Text = "OFF")
         Assert.Equal("OFF", a.Label5.Text)
+        ' A unit that falls silent after the request: the last completed reading stays.
+        Muta("Tz")
+        a.Button7.PerformClick()
+        Attendi(Function() a.Label5.Text <> "OFF")
+        Assert.Equal("1465 mV", a.Label5.Text)
         a.Close()
         Assert.False(f.Timer1.Enabled)
     End Sub
