@@ -5,7 +5,7 @@ Partial Public Class Form1
     Public v_gas_sensor_initialize_min As Integer
     Public v_gas_sensor_initialize_max As Integer
 
-    Friend WithEvents v As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
 
     ''' <summary>
@@ -254,7 +254,7 @@ fine02:
 
         ' The setting groups are disabled during the transfer. Every exit path, failures included,
         ' reaches fine and enables them again.
-        v.Enabled = False
+        GroupBox1.Enabled = False
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox5.Enabled = False
@@ -361,7 +361,7 @@ fine02:
 ' Reached on success and on every failure, so the controls are always re-enabled and the labels
 ' refreshed.
 fine:
-        v.Enabled = True
+        GroupBox1.Enabled = True
         GroupBox2.Enabled = True
         GroupBox3.Enabled = True
         GroupBox5.Enabled = True
@@ -394,7 +394,7 @@ fine:
         Dim dta_value As Integer
         Dim dta_string As String
 
-        v.Enabled = False
+        GroupBox1.Enabled = False
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox5.Enabled = False
@@ -517,7 +517,7 @@ fine:
 
 ' Always reached, so a failed transfer never leaves the setting groups disabled.
 fine02:
-        v.Enabled = True
+        GroupBox1.Enabled = True
         GroupBox2.Enabled = True
         GroupBox3.Enabled = True
         GroupBox5.Enabled = True

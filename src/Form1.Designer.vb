@@ -23,7 +23,7 @@ Partial Class Form1
         Me.components = New System.ComponentModel.Container()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.SerialPort1 = New SerialPort(Me.components)
-        Me.v = New System.Windows.Forms.GroupBox()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -132,7 +132,7 @@ Partial Class Form1
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
-        Me.v.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
         Me.GroupBox5.SuspendLayout()
@@ -141,25 +141,25 @@ Partial Class Form1
         Me.GroupBox4.SuspendLayout()
         Me.SuspendLayout()
         '
-        'v
+        'GroupBox1
         '
-        Me.v.Controls.Add(Me.Label26)
-        Me.v.Controls.Add(Me.Label2)
-        Me.v.Controls.Add(Me.Label1)
-        Me.v.Controls.Add(Me.Button1)
-        Me.v.Controls.Add(Me.Button2)
-        Me.v.Controls.Add(Me.Label3)
-        Me.v.Controls.Add(Me.Label4)
-        Me.v.Controls.Add(Me.Button4)
-        Me.v.Controls.Add(Me.Button3)
-        Me.v.Controls.Add(Me.Label5)
-        Me.v.Controls.Add(Me.Label6)
-        Me.v.Controls.Add(Me.Button6)
-        Me.v.Controls.Add(Me.Button5)
-        Me.v.Location = New System.Drawing.Point(12, 12)
-        Me.v.Name = "v"
-        Me.v.Size = New System.Drawing.Size(300, 140)
-        Me.v.Text = ""
+        Me.GroupBox1.Controls.Add(Me.Label26)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.Button1)
+        Me.GroupBox1.Controls.Add(Me.Button2)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.Label4)
+        Me.GroupBox1.Controls.Add(Me.Button4)
+        Me.GroupBox1.Controls.Add(Me.Button3)
+        Me.GroupBox1.Controls.Add(Me.Label5)
+        Me.GroupBox1.Controls.Add(Me.Label6)
+        Me.GroupBox1.Controls.Add(Me.Button6)
+        Me.GroupBox1.Controls.Add(Me.Button5)
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 12)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(300, 140)
+        Me.GroupBox1.Text = ""
         '
         'Label26
         '
@@ -934,7 +934,7 @@ Partial Class Form1
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 576)
-        Me.Controls.Add(Me.v)
+        Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox5)
@@ -949,7 +949,7 @@ Partial Class Form1
         Me.Controls.Add(Me.ProgressBar1)
         Me.Name = "Form1"
         Me.Text = ""
-        Me.v.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox5.ResumeLayout(False)

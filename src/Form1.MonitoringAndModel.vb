@@ -142,7 +142,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub v_Enter(sender As Object, e As EventArgs) Handles v.Enter
+    Private Sub GroupBox1_Enter(sender As Object, e As EventArgs) Handles GroupBox1.Enter
 
     End Sub
 End Class

@@ -18,7 +18,7 @@ Partial Public Class Form1
 
         ' These groups stay disabled from here until the label. Every exit path passes through it,
         ' so none can be left disabled.
-        v.Enabled = False
+        GroupBox1.Enabled = False
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox5.Enabled = False
@@ -470,7 +470,7 @@ Partial Public Class Form1
 
 ' This is the single exit point for success and for every failure branch above.
 fine_Button36_Click:
-        v.Enabled = True
+        GroupBox1.Enabled = True
         GroupBox2.Enabled = True
         GroupBox3.Enabled = True
         GroupBox5.Enabled = True

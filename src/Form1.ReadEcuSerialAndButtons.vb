@@ -10,7 +10,7 @@ Partial Public Class Form1
     Private Sub Button35_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button35.Click 'RECEIVE PARAMETER
         Dim dato As Integer = 0
         Dim a As String = ""
-        v.Enabled = False
+        GroupBox1.Enabled = False
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox5.Enabled = False
@@ -332,7 +332,7 @@ Partial Public Class Form1
         barra_avanzamento(0, 19, 19)
         registro("RECEIVE COMPLETED")
 STOP_RICEZIONE:
-        v.Enabled = True
+        GroupBox1.Enabled = True
         GroupBox2.Enabled = True
         GroupBox3.Enabled = True
         GroupBox5.Enabled = True
