@@ -246,11 +246,7 @@ fine02:
 
         Dim aa As Integer
 
-        Dim dta_value As Integer
         Dim dta_string As String
-
-        Dim aa_range As Integer
-        Dim bb_range As Integer
 
         ' The setting groups are disabled during the transfer. Every exit path, failures included,
         ' reaches fine and enables them again.
@@ -311,13 +307,10 @@ fine02:
 
         barra_avanzamento(0, 2, 1)
 
-        dta_value = v_gear_force
         ' The implicit conversion gives the decimal text, so 250 is sent as "2", "5", "0" and then
         ' "E".
-        dta_string = dta_value
-        aa_range = Len(dta_string) - 1
-
-        For aa = 0 To aa_range
+        dta_string = v_gear_force
+        For aa = 0 To Len(dta_string) - 1
             t_byte = dta_string(aa)
             SerialPort1_SendData(t_byte)
             ' Each character is checked on its own, so a failure stops the transfer before the
@@ -337,11 +330,8 @@ fine02:
 
         barra_avanzamento(0, 2, 2)
 
-        dta_value = v_gear_timing
-        dta_string = dta_value
-        bb_range = Len(dta_string) - 1
-
-        For aa = 0 To bb_range
+        dta_string = v_gear_timing
+        For aa = 0 To Len(dta_string) - 1
             t_byte = dta_string(aa)
             SerialPort1_SendData(t_byte)
             If errori_com > 0 Then
@@ -387,11 +377,6 @@ fine:
 
         Dim aa As Integer
 
-        Dim aa_range As Integer
-        Dim bb_range As Integer
-        Dim cc_range As Integer
-
-        Dim dta_value As Integer
         Dim dta_string As String
 
         GroupBox1.Enabled = False
@@ -453,11 +438,8 @@ fine:
 
         barra_avanzamento(0, 3, 1)
 
-        dta_value = v_speed_connection
-        dta_string = dta_value
-        aa_range = Len(dta_string) - 1
-
-        For aa = 0 To aa_range
+        dta_string = v_speed_connection
+        For aa = 0 To Len(dta_string) - 1
             t_byte = dta_string(aa)
             SerialPort1_SendData(t_byte)
             If errori_com > 0 Then
@@ -473,11 +455,8 @@ fine:
 
         barra_avanzamento(0, 3, 2)
 
-        dta_value = v_tipo_remote_control
-        dta_string = dta_value
-        bb_range = Len(dta_string) - 1
-
-        For aa = 0 To bb_range
+        dta_string = v_tipo_remote_control
+        For aa = 0 To Len(dta_string) - 1
             t_byte = dta_string(aa)
             SerialPort1_SendData(t_byte)
             If errori_com > 0 Then
@@ -493,11 +472,8 @@ fine:
 
         barra_avanzamento(0, 3, 3)
 
-        dta_value = v_tipo_sensore_cambio
-        dta_string = dta_value
-        cc_range = Len(dta_string) - 1
-
-        For aa = 0 To cc_range
+        dta_string = v_tipo_sensore_cambio
+        For aa = 0 To Len(dta_string) - 1
             t_byte = dta_string(aa)
             SerialPort1_SendData(t_byte)
             If errori_com > 0 Then

@@ -346,8 +346,6 @@ STOP_RICEZIONE:
     ''' errori_com beforehand, because success never resets it.
     ''' </summary>
     Private Sub SerialPort1_DataReceive(ByRef dato As String)
-        Dim x As String = ""
-        Dim n As Integer = 0
         If porta_com <> "" Then
             ' Using disposes SerialPort1 at the end of the call, which closes the port. Every
             ' character therefore opens the port, exchanges one byte and closes it again.
@@ -368,8 +366,7 @@ STOP_RICEZIONE:
                     SerialPort1.Write("r")
                     ' ReadChar returns a character code, which Chr turns back into a one-character
                     ' string.
-                    x = Chr(SerialPort1.ReadChar)
-                    dato = x
+                    dato = Chr(SerialPort1.ReadChar)
                 Catch ex As Exception
                     errori_com = 1
                 End Try
@@ -385,7 +382,6 @@ STOP_RICEZIONE:
     ''' can test errori_com right after the call.
     ''' </summary>
     Sub SerialPort1_SendData(ByVal data As String)
-        Dim v As String = ""
         If porta_com <> "" Then
             Using SerialPort1
                 Try
@@ -399,8 +395,7 @@ STOP_RICEZIONE:
                         SerialPort1.Open()
                     End If
                     SerialPort1.Write(data)
-                    v = Chr(SerialPort1.ReadChar)
-                    If v <> data Then
+                    If Chr(SerialPort1.ReadChar) <> data Then
                         errori_com = 1
                     Else
                         errori_com = 0
