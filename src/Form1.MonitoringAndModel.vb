@@ -4,7 +4,7 @@ Partial Public Class Form1
     Public canale_da_monitorare As String
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        Dim a As Integer
+        Dim millivolt As Integer
 
         ' An empty channel name means monitoring is off, so the gas bar and label reset and
         ' velocita_com returns to "normale".
@@ -22,12 +22,10 @@ Partial Public Class Form1
             monitoring("z")
             ' Scales the reading to millivolts, e.g. 50 gives 50 * 10 * 5000 / 1024 = 2441.4,
             ' stored as 2441 in the Integer.
-            a = valore_monitorizzato * 10 * 5000 / 1024
-
-            a = CStr(a)
+            millivolt = valore_monitorizzato * 10 * 5000 / 1024
             ' ProgressBar.Value must stay between Minimum and Maximum, or the assignment throws.
             Form2.ProgressBar1.Value = valore_monitorizzato
-            Form2.Label5.Text = a & " mV"
+            Form2.Label5.Text = millivolt & " mV"
             Form2.Label10.Text = ""
             Form2.Focus()
 
@@ -35,7 +33,7 @@ Partial Public Class Form1
 
         If canale_da_monitorare = "cambio" Then
             monitoring("v")
-            a = valore_monitorizzato * 10 * 5000 / 1024
+            millivolt = valore_monitorizzato * 10 * 5000 / 1024
             ' Sensor type 0 counts a shift when the scaled reading rises above zero position plus
             ' the force threshold; any other type counts one when it falls below zero position
             ' minus it.
@@ -53,14 +51,13 @@ Partial Public Class Form1
                 End If
             End If
 
-            a = CStr(a)
             Form2.ProgressBar2.Value = valore_monitorizzato
-            Form2.Label8.Text = a & " mV"
+            Form2.Label8.Text = millivolt & " mV"
             Form2.Focus()
 
         End If
         If canale_da_monitorare = "remote" Then
-            Dim b As Integer
+            Dim passi As Integer
             monitoring("u")
             If v_tipo_remote_control = 1 Then
 
@@ -75,16 +72,14 @@ Partial Public Class Form1
 
             Else
 
-                ' The quotient is rounded when stored in the Integer b.
-                b = valore_monitorizzato * 10 / My.Settings.divisor_analog_remote_control
-                Form2.Label12.Text = "ANALOG - Delta sensitive: " & b & " Step"
+                ' The quotient is rounded when stored in the Integer passi.
+                passi = valore_monitorizzato * 10 / My.Settings.divisor_analog_remote_control
+                Form2.Label12.Text = "ANALOG - Delta sensitive: " & passi & " Step"
 
             End If
-            a = valore_monitorizzato * 10 * 5000 / 1024
-
-            a = CStr(a)
+            millivolt = valore_monitorizzato * 10 * 5000 / 1024
             Form2.ProgressBar3.Value = valore_monitorizzato
-            Form2.Label9.Text = a & " mV"
+            Form2.Label9.Text = millivolt & " mV"
             Form2.Focus()
 
 
