@@ -14,7 +14,7 @@ Partial Public Class Form1
         Dim car As String
         Dim txt As String
         Dim i As Integer
-        Dim tffs As Integer
+        Dim posizione As Integer
 
         ' These groups stay disabled from here until the label. Every exit path passes through it,
         ' so none can be left disabled.
@@ -86,8 +86,8 @@ Partial Public Class Form1
         ' CStr gives plain decimal text. For example, 125 is sent as "1", "2", "5", then "E", and
         ' 0 is sent as "0" then "E". A negative value would send "-" before its digits.
         txt = CStr(v_spin_1)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             ' The digit sends test errori_com > 0, while each "E" send tests <> 0. The two checks
             ' differ only if errori_com goes negative.
@@ -107,8 +107,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_spin_2)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -127,8 +127,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_spin_3)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -147,8 +147,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_cut_1)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -167,8 +167,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_cut_2)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -187,8 +187,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_cut_3)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -207,8 +207,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_gas_level)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -227,8 +227,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_gas_level_b)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -247,8 +247,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_gas_shift)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -267,8 +267,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_gas_shift_b)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -287,8 +287,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_gas_power)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -307,8 +307,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_fr_pulse)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -327,8 +327,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_rr_pulse)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -347,8 +347,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_fr_dim)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -367,8 +367,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_rr_dim)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -387,8 +387,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_map_shift)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -407,8 +407,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_engine)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -429,8 +429,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_gear_timing)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)
@@ -449,8 +449,8 @@ Partial Public Class Form1
 
 
         txt = CStr(v_gear_force)
-        For tffs = 0 To Len(txt) - 1
-            car = txt.Substring(tffs, 1)
+        For posizione = 0 To Len(txt) - 1
+            car = txt.Substring(posizione, 1)
             SerialPort1_SendData(car)
             If errori_com > 0 Then
                 MsgBox("Comunication failed", MsgBoxStyle.Exclamation)

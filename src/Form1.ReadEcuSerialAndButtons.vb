@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button35_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button35.Click 'RECEIVE PARAMETER
         Dim dato As Integer = 0
-        Dim a As String = ""
+        Dim carattere As String = ""
         GroupBox1.Enabled = False
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
@@ -61,12 +61,12 @@ Partial Public Class Form1
         ' Each value arrives as ASCII decimal digits, one character per request, ended by "E". For
         ' example, "1", "2", "7", "E" gives 1*100 + 2*10 + 7 = 127. A bare "E" gives 0. Other
         ' characters are not checked and are folded in as Asc - 48.
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
@@ -76,192 +76,192 @@ Partial Public Class Form1
         v_spin_1 = dato
         ' The third argument counts received values from 0 to 19 against a maximum of 19.
         barra_avanzamento(0, 19, 1)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_spin_2 = dato
         barra_avanzamento(0, 19, 2)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_spin_3 = dato
         barra_avanzamento(0, 19, 3)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_cut_1 = dato
         barra_avanzamento(0, 19, 4)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_cut_2 = dato
         barra_avanzamento(0, 19, 5)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_cut_3 = dato
         barra_avanzamento(0, 19, 6)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_gas_level = dato
         barra_avanzamento(0, 19, 7)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_gas_level_b = dato
         barra_avanzamento(0, 19, 8)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_gas_shift = dato
         barra_avanzamento(0, 19, 9)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_gas_shift_b = dato
         barra_avanzamento(0, 19, 10)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_gas_power = dato
         barra_avanzamento(0, 19, 11)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_fr_pulse = dato
         barra_avanzamento(0, 19, 12)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_rr_pulse = dato
         barra_avanzamento(0, 19, 13)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_fr_dim = dato
         barra_avanzamento(0, 19, 14)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_rr_dim = dato
         barra_avanzamento(0, 19, 15)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_map_shift = dato
         barra_avanzamento(0, 19, 16)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
@@ -277,24 +277,24 @@ Partial Public Class Form1
             RadioButton2.Checked = False
         End If
         barra_avanzamento(0, 19, 17)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
         End While
         v_gear_timing = dato
         barra_avanzamento(0, 19, 18)
-        SerialPort1_DataReceive(a) 'aspetto set up
+        SerialPort1_DataReceive(carattere) 'aspetto set up
         If errori_com <> 0 Then GoTo STOP_RICEZIONE
         dato = 0
-        While a <> "E"
-            dato = dato * 10 + Asc(a) - 48
-            SerialPort1_DataReceive(a)
+        While carattere <> "E"
+            dato = dato * 10 + Asc(carattere) - 48
+            SerialPort1_DataReceive(carattere)
             If errori_com <> 0 Then
                 GoTo STOP_RICEZIONE
             End If
