@@ -54,7 +54,7 @@ Partial Public Class Form1
         Dim objWMIService As Object
         Dim objItems As Object
         Dim objItem As Object
-        Dim nc As String
+        Dim nome_porta As String
         objWMIService = GetObject("winmgmts:")
         objItems = objWMIService.ExecQuery("Select * from Win32_PnPEntity")
         Dim j As Integer
@@ -68,12 +68,12 @@ Partial Public Class Form1
                 ' Only devices whose manufacturer is exactly "FTDI" are kept as candidate ports.
                 ' Slots are filled in discovery order from 0.
                 If objItem.Manufacturer = "FTDI" Then
-                    nc = objItem.Name
+                    nome_porta = objItem.Name
                     ' Takes the text between the parentheses of the device name, e.g. "USB Serial
                     ' Port (COM3)" gives "COM3".
-                    nc = nc.Split("("c)(1)
-                    nc = nc.Split(")"c)(0)
-                    array_porte_com(j) = nc
+                    nome_porta = nome_porta.Split("("c)(1)
+                    nome_porta = nome_porta.Split(")"c)(0)
+                    array_porte_com(j) = nome_porta
                     j = j + 1
                 End If
             End If
